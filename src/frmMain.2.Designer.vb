@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ArquivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmNovo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAbrir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSalvar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSalvarComo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmImprimir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmSair As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DesfazerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RecortarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopiarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualizarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BarraDeFerramentasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BarraDeEstadoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HardwareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SerialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmGravar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmLer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmRun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmStop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmAlteraSenha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmVersao As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSinal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmDebug As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmReset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AjudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TópicosDeAjudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SobreCellControlSoftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbNovo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAbrir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSalvar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSerial As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbRecortar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCopiar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbColar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbGravar As System.Windows.Forms.ToolStripButton
+End Class
