@@ -41,6 +41,11 @@ Public Class frmEditaTelefone
         Dim Flag_OK As Boolean
 
         Flag_OK = True
+        For Each c As Char In telefone
+            If c < "0"c Or c > "9"c Then
+                Flag_OK = False
+            End If
+        Next
 
         isValidTelefone = Flag_OK
 

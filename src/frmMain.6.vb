@@ -401,18 +401,18 @@ Partial Public Class frmMain
                 strA1 = Mid(strLine, 11, 4)
                 MSG.m_nBB(chk) = Val(strA1)
 
-                ' Column 16 gives the decimal position, so "2" yields "00,00". Digits other than 0
+                ' Column 16 gives the decimal position, so "2" yields "00.00". Digits other than 0
                 ' to 4 leave the previous mask in place.
                 If Mid(strLine, 16, 1) = "0" Then
                     MSG.m_strPt(chk) = "0000"
                 ElseIf Mid(strLine, 16, 1) = "1" Then
-                    MSG.m_strPt(chk) = "000,0"
+                    MSG.m_strPt(chk) = "000.0"
                 ElseIf Mid(strLine, 16, 1) = "2" Then
-                    MSG.m_strPt(chk) = "00,00"
+                    MSG.m_strPt(chk) = "00.00"
                 ElseIf Mid(strLine, 16, 1) = "3" Then
-                    MSG.m_strPt(chk) = "0,000"
+                    MSG.m_strPt(chk) = "0.000"
                 ElseIf Mid(strLine, 16, 1) = "4" Then
-                    MSG.m_strPt(chk) = ",0000"
+                    MSG.m_strPt(chk) = ".0000"
                 End If
 
             End If
@@ -498,8 +498,9 @@ Partial Public Class frmMain
         End If
 
         strLine = FileReader.ReadLine
-        ' As with the baud rate, 255 falls back to the first parity entry.
-        If strLine <> 255 Then
+        ' The parity line is the text of a parity entry, so it is compared as text; 255 falls back
+        ' to the first parity entry.
+        If strLine <> "255" Then
             Me.cmbParidade.Text = strLine
         Else
             Me.cmbParidade.SelectedIndex = 0
@@ -750,7 +751,7 @@ err_handler:
 
                 My.Settings.PIN = frmPin.txtPin.Text
 
-                OpenProgressBar("Gravando configuração...", 2)
+                OpenProgressBar("Gravando configuração...", 3)
                 If OpenPort() Then
                     UpdateProgressBar("Apagando senha anterior...")
                     ' This command carries no PIN. The 1 s pause comes before the PIN command,

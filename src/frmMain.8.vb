@@ -38,27 +38,31 @@ Partial Public Class frmMain
         End If
         'le o baud rate
         strAux = sr.ReadLine()
-        ' The baud rate is coded by the last character of the line. For example, a line ending in
-        ' 4 gives 19200. Codes other than 0 to 8 fall back to 9600.
-        s = CInt(Strings.Right(strAux, 1))
+        ' The baud rate is coded by the number after the colon, with GSDSalva's table. For example,
+        ' "Baud:6" gives 19200. Codes other than 0 to 10 fall back to 9600.
+        s = Val(Mid$(strAux, InStrRev(strAux, ":") + 1))
         Select Case s
             Case 0
-                strAux = "1200"
+                strAux = "600"
             Case 1
-                strAux = "2400"
+                strAux = "1200"
             Case 2
-                strAux = "9600"
+                strAux = "2400"
             Case 3
-                strAux = "14400"
+                strAux = "4800"
             Case 4
-                strAux = "19200"
+                strAux = "9600"
             Case 5
-                strAux = "38400"
+                strAux = "14400"
             Case 6
-                strAux = "56000"
+                strAux = "19200"
             Case 7
-                strAux = "57600"
+                strAux = "38400"
             Case 8
+                strAux = "56000"
+            Case 9
+                strAux = "57600"
+            Case 10
                 strAux = "115200"
             Case Else
                 strAux = "9600"

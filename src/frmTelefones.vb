@@ -76,10 +76,13 @@ Public Class frmTelefones
             ' Slots up to the count are edited in place; a later slot opens the next free slot
             ' instead.
             If lvwItem.Text <= My.Settings.totalTelefones Then
-                AbreTelefone(lvwItem.Text)
+                If AbreTelefone(lvwItem.Text) Then
+                    Call fillTelefones()
+                End If
             Else
                 If AbreTelefone(My.Settings.totalTelefones + 1) Then
                     My.Settings.totalTelefones += 1
+                    Call fillTelefones()
                 End If
 
             End If
