@@ -292,7 +292,7 @@ error1:
         cks = 65535
 
         'Byte 1 - Endereço do Dispositivo
-        strBuffer &= Chr(cboCjDxNet.Text)
+        strBuffer &= ChrW(cboCjDxNet.Text)
         calccks(CByte(Val(cboCjDxNet.Text)))
 
         'Byte 2 - Função Write Single Register (0x06)
@@ -307,8 +307,8 @@ error1:
         lvar = Val(cboVariavel.Text) - 1
 
         If lvar >= 0 Then
-            strBuffer &= Chr(HiByte(lvar))
-            strBuffer &= Chr(LoByte(lvar))
+            strBuffer &= ChrW(HiByte(lvar))
+            strBuffer &= ChrW(LoByte(lvar))
             calccks(HiByte(lvar))
             calccks(LoByte(lvar))
 
@@ -318,16 +318,16 @@ error1:
             Dim vl As Long
             vl = CLng(cboValor.Text)
 
-            strBuffer &= Chr(HiByte(vl))
-            strBuffer &= Chr(LoByte(vl))
+            strBuffer &= ChrW(HiByte(vl))
+            strBuffer &= ChrW(LoByte(vl))
             calccks(HiByte(vl))
             calccks(LoByte(vl))
 
             'Byte 7 - CKS Lo
             'Byte 8 - CKS Hi
 
-            strBuffer &= Chr(LoByte(cks))
-            strBuffer &= Chr(HiByte(cks))
+            strBuffer &= ChrW(LoByte(cks))
+            strBuffer &= ChrW(HiByte(cks))
         End If
         Return strBuffer
     End Function
@@ -338,7 +338,7 @@ error1:
         cks = 65535
 
         'Byte 1 - Endereço do Dispositivo
-        strBuffer &= "" & Chr(cboCjDxNet.Text)
+        strBuffer &= "" & ChrW(cboCjDxNet.Text)
         calccks(CByte(Val(cboCjDxNet.Text)))
 
         'Byte 2 - Função Read Holding Registers (0x03)
@@ -353,8 +353,8 @@ error1:
         Dim lvar As Long
         lvar = cboVariavel.Text
 
-        strBuffer &= Chr(HiByte(lvar))
-        strBuffer &= Chr(LoByte(lvar))
+        strBuffer &= ChrW(HiByte(lvar))
+        strBuffer &= ChrW(LoByte(lvar))
         calccks(HiByte(lvar))
         calccks(LoByte(lvar))
 
@@ -368,8 +368,8 @@ error1:
 
         'Byte 7 - CKS Lo
         'Byte 8 - CKS Hi   
-        strBuffer &= Chr(LoByte(cks))
-        strBuffer &= Chr(HiByte(cks))
+        strBuffer &= ChrW(LoByte(cks))
+        strBuffer &= ChrW(HiByte(cks))
 
         Return strBuffer
     End Function

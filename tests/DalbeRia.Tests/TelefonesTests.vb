@@ -1,0 +1,36 @@
+''' <summary>Hardware > Lista de Telefones and its edit dialog.</summary>
+Public Class TelefonesTests
+
+    <Fact>
+    Sub Edita_RecusaOQueNaoSaoDigitosEGuardaONumero()
+        NaThread(Sub()
+                     Dim f = Principal()
+                     Config.totalTelefones = 8
+                     Dim strNaLista As String = ""
+                     Dim bAberto As New List(Of Boolean)
+                     Using d As New Dialogos
+                         d.Quando(Of Global.DalbeRia.frmEditaTelefone)(Sub(x)
+                                                                           For Each strNumero In {"12a4", ""}
+                                                                               x.txtTelefone.Text = strNumero
+                                                                               x.btnOK.PerformClick()
+                                                                               bAberto.Add(x.DialogResult = DialogResult.None)
+                                                                           Next
+                                                                           x.txtTelefone.Text = "5551234"
+                                                                           x.btnOK.PerformClick()
+                                                                       End Sub)
+                         d.Quando(Of Global.DalbeRia.frmTelefones)(Sub(x)
+                                                                       x.lvwTelefones.Items(0).Selected = True
+                                                                       x.btnEdita.PerformClick()
+                                                                       strNaLista = x.lvwTelefones.Items(0).SubItems(1).Text
+                                                                       x.btnOK.PerformClick()
+                                                                   End Sub)
+                         f.tsbTelefones.PerformClick()
+                         Assert.Equal({"Telefone deve conter apenas numeros", "Preencha o numero do telefone"}, d.Mensagens)
+                     End Using
+                     Assert.Equal({True, True}, bAberto)
+                     Assert.Equal("5551234", strNaLista)
+                     Assert.Equal("5551234", f.m_strTelefone(1))
+                 End Sub)
+    End Sub
+
+End Class
