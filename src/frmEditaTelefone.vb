@@ -2,8 +2,8 @@ Public Class frmEditaTelefone
 
 #Region "BOTOES"
     ''' <summary>
-    ''' Setting DialogResult to None undoes the OK the button set in the designer, so the dialog
-    ''' stays open for correction.
+    ''' The button sets no DialogResult of its own: only a valid number closes the dialog with OK,
+    ''' so a refused one leaves it open for correction.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Função de validação do Form

@@ -8,9 +8,9 @@ Public Class frmIndices
         If txtSMS.Text.Length > 20 Then
             MsgBox("Tamanho maximo para cada SMS é de 20 caracteres.")
             txtSMS.Focus()
-            Me.DialogResult = Windows.Forms.DialogResult.None
             Exit Sub
         End If
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 

@@ -6,19 +6,17 @@ Public Class MensagemTests
         NaThread(Sub()
                      Dim f = Principal()
                      f.lvwMsg.Items(0).Selected = True
-                     Dim bAberto As Boolean
+                     ' One entry a time the dialog is found open: a refused one must leave it open.
+                     Dim textos As New Queue(Of String)({"ABCDEFGHIJKLMNOPQRSTU", "ABCDEFGHIJKLMNOPQRST"})
                      Using d As New Dialogos
                          d.Quando(Of Global.DalbeRia.frmIndices)(Sub(x)
-                                                                     x.txtSMS.Text = "ABCDEFGHIJKLMNOPQRSTU"
-                                                                     x.btnOK.PerformClick()
-                                                                     bAberto = (x.DialogResult = DialogResult.None)
-                                                                     x.txtSMS.Text = "ABCDEFGHIJKLMNOPQRST"
+                                                                     x.txtSMS.Text = textos.Dequeue()
                                                                      x.btnOK.PerformClick()
                                                                  End Sub)
                          Chama(f, "lvwMsg_DoubleClick", f.lvwMsg, EventArgs.Empty)
                          Assert.Equal({"Tamanho maximo para cada SMS é de 20 caracteres."}, d.Mensagens)
                      End Using
-                     Assert.True(bAberto)
+                     Assert.Empty(textos)
                      Assert.Equal("ABCDEFGHIJKLMNOPQRST", f.MSG.m_strMsg(1))
                      Assert.Equal("ABCDEFGHIJKLMNOPQRST", f.lvwMsg.Items(0).SubItems(1).Text)
                  End Sub)

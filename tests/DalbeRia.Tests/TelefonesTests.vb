@@ -7,15 +7,11 @@ Public Class TelefonesTests
                      Dim f = Principal()
                      Config.totalTelefones = 8
                      Dim strNaLista As String = ""
-                     Dim bAberto As New List(Of Boolean)
+                     ' One entry a time the dialog is found open: a refused one must leave it open.
+                     Dim numeros As New Queue(Of String)({"12a4", "", "5551234"})
                      Using d As New Dialogos
                          d.Quando(Of Global.DalbeRia.frmEditaTelefone)(Sub(x)
-                                                                           For Each strNumero In {"12a4", ""}
-                                                                               x.txtTelefone.Text = strNumero
-                                                                               x.btnOK.PerformClick()
-                                                                               bAberto.Add(x.DialogResult = DialogResult.None)
-                                                                           Next
-                                                                           x.txtTelefone.Text = "5551234"
+                                                                           x.txtTelefone.Text = numeros.Dequeue()
                                                                            x.btnOK.PerformClick()
                                                                        End Sub)
                          d.Quando(Of Global.DalbeRia.frmTelefones)(Sub(x)
@@ -27,7 +23,7 @@ Public Class TelefonesTests
                          f.tsbTelefones.PerformClick()
                          Assert.Equal({"Telefone deve conter apenas numeros", "Preencha o numero do telefone"}, d.Mensagens)
                      End Using
-                     Assert.Equal({True, True}, bAberto)
+                     Assert.Empty(numeros)
                      Assert.Equal("5551234", strNaLista)
                      Assert.Equal("5551234", f.m_strTelefone(1))
                  End Sub)
