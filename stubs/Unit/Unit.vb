@@ -59,6 +59,10 @@ Module Unit
         m_param("BAU") = "4 0 "
         m_param("CSD") = "000 000 000"
         m_param("NUM") = "0"
+        ' The measurement frames that Gravar writes (frmMain.MontaDXQ, MontaDXA); ler_temp looks
+        ' for the Chr(4) in DXQ.
+        m_param("DXQ") = Latin1.GetString(New Byte() {1, 4, 0, 12, 1, &HB5})
+        m_param("DXA") = Latin1.GetString(New Byte() {2, 4, &HA5, &HFE, &HFB, &H60})
         For i As Integer = 1 To 8
             m_param("PER" & i.ToString("00")) = "0"
         Next
@@ -91,7 +95,8 @@ Module Unit
                 cmd.Clear()
             End If
             If m_bStatus AndAlso DateTime.Now >= proximoStatus Then
-                Envia(String.Format("RUN:{0} ADD:{1} CSQ:{2}", If(m_bRun, 1, 0), m_param("ADD"), m_nSinal) & vbCrLf)
+                ' The line break closes the frame, so that each status line starts a line of its own.
+                Envia(String.Format("RUN:{0} ADD:{1} CSQ:{2}", If(m_bRun, 1, 0), m_param("ADD"), m_nSinal).PadRight(FRAME - 2) & vbCrLf)
                 proximoStatus = DateTime.Now.AddSeconds(1)
             End If
         Loop
