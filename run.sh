@@ -40,7 +40,7 @@ start)
     display
     mono stubs/Unit/bin/Debug/net48/Unit.exe "$UNIT_PORT" "Firmware 1.0 (unidade simulada)" 18 >/tmp/dalberia-unit.log 2>&1 &
     unit=$!
-    trap 'kill $unit 2>/dev/null' EXIT
+    trap 'kill $unit 2>/dev/null || true' EXIT
     echo "Unidade simulada em $UNIT_PORT (registro em /tmp/dalberia-unit.log); DISPLAY=$DISPLAY"
     LD_PRELOAD=$SHIM mono src/bin/Debug/net48/DalbeRia.exe
     ;;
