@@ -27,7 +27,8 @@ test)
     display
     out=$(mktemp)
     status=0
-    LD_PRELOAD=$SHIM mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
+    LD_PRELOAD=$SHIM mono "${packages%/}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
         tests/DalbeRia.Tests/bin/Debug/net48/DalbeRia.Tests.dll | tee "$out" || status=$?
     # Total: N, Errors: E, Failed: F, Skipped: S
     grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$out" | tr -dc '0-9 ' |
