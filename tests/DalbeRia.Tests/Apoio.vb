@@ -33,7 +33,7 @@ Module Apoio
 
     ''' <summary>The main window, made and shown as the program's start makes it.</summary>
     Function Principal() As Global.DalbeRia.frmMain
-        Dim f = Global.DalbeRia.My.MyProject.Forms.frmMain
+        Dim f = Forms().frmMain
         f.Show()
         Application.DoEvents()
         Return f
