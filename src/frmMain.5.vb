@@ -440,6 +440,7 @@ Erro:
             m_strBaudSerial = My.Settings.BaudRate
         End If
 
+        cmbBaudRate.Items.Clear()
         cmbBaudRate.Items.Add("600")
         cmbBaudRate.Items.Add("1200")
         cmbBaudRate.Items.Add("2400")
@@ -455,11 +456,13 @@ Erro:
         ' settings.
         cmbBaudRate.Text = "9600"
 
+        cmbParidade.Items.Clear()
         cmbParidade.Items.Add("Nenhum")
         cmbParidade.Items.Add("Par")
         cmbParidade.Items.Add("Impar")
         cmbParidade.Text = "Nenhum"
 
+        cmbStopBits.Items.Clear()
         cmbStopBits.Items.Add("1")
         cmbStopBits.Items.Add("2")
 

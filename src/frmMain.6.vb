@@ -556,9 +556,8 @@ err_handler:
         Dim nVar2 As Integer
         Dim lngAux As Long
 
-        ' Only the first contMsg records are decoded. contMsg is the count of non-blank SMS lines,
-        ' not the number of MSG records read.
-        For nCont = 1 To contMsg
+        ' Every one of the 32 MSG records that ler_temp read is decoded.
+        For nCont = 1 To 32
 
             strDx = MSG.m_strMsgSerial(nCont)
             MSG.m_nCjDx(nCont) = 0

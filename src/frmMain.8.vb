@@ -221,7 +221,7 @@ Partial Public Class frmMain
             MSG.m_strPt(x) = Mid$(strAux, pos + 1)
 
             strAux = sr.ReadLine()
-            pos = InStrRev(strAux, ":")
+            pos = InStr(strAux, ":")
             MSG.m_strMsg(x) = Mid$(strAux, pos + 1)
 
             strAux = sr.ReadLine()
@@ -582,8 +582,7 @@ trata:
 
         frmPin.txtPin.Text = My.Settings.PIN
         If frmPin.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            ' The PIN is checked by the dialog only. Unlike Run and Stop, the entered PIN is not
-            ' saved here.
+            My.Settings.PIN = frmPin.txtPin.Text
             frmDebug.Show()
         End If
     End Sub
@@ -592,6 +591,7 @@ trata:
 
         frmPin.txtPin.Text = My.Settings.PIN
         If frmPin.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            My.Settings.PIN = frmPin.txtPin.Text
             frmNivelSinal.Show()
         End If
     End Sub

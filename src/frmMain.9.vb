@@ -32,14 +32,14 @@ Partial Public Class frmMain
                     strPerm = strPerm & " -   "
                 End If
             Next
-            PrintText.Print(vbTab & Format(Str(i), "  00") & vbTab & vbTab & MSG.m_strOrigem(i) & vbTab & vbTab & MSG.m_nCjDx(i) & vbTab & MSG.m_nEndDx(i) & vbTab & MSG.m_nVariavel(i) & vbTab & MSG.m_nValor(i) & vbTab & MSG.m_nA1(i) & vbTab & MSG.m_nA2(i) & vbTab & MSG.m_nBB(i) & vbTab & MSG.m_strPt(i) & vbTab & " " & strPerm & vbTab & MSG.m_strMsg(i))
+            PrintText.Print(vbTab & Format(i, "  00") & vbTab & vbTab & MSG.m_strOrigem(i) & vbTab & vbTab & MSG.m_nCjDx(i) & vbTab & MSG.m_nEndDx(i) & vbTab & MSG.m_nVariavel(i) & vbTab & MSG.m_nValor(i) & vbTab & MSG.m_nA1(i) & vbTab & MSG.m_nA2(i) & vbTab & MSG.m_nBB(i) & vbTab & MSG.m_strPt(i) & vbTab & " " & strPerm & vbTab & MSG.m_strMsg(i))
         Next
         PrintText.Print(vbTab & " ")
         PrintText.Print(vbTab & " ")
         PrintText.Print(vbTab & "Lista de Telefones:")
         PrintText.Print(vbTab & "Índice" & Space(15) & "Telefones")
         For i As Byte = 1 To 8
-            PrintText.Print(vbTab & Format(Str(i), "  00") & vbTab & vbTab & m_strTelefone(i))
+            PrintText.Print(vbTab & Format(i, "  00") & vbTab & vbTab & m_strTelefone(i))
         Next
         PrintText.Print(vbTab & " ")
         If m_strOperadora <> "" Then

@@ -15,7 +15,7 @@ Public Class ArquivoTests
             .m_strPt(1) = "00.00"
             .setCheckAt(1, 1, True)
             .setCheckAt(1, 2, True)
-            .m_strMsg(2) = "Bomba ligada"
+            .m_strMsg(2) = "Bomba: ligada 2"
             .m_nCjDx(2) = 4
             .m_nVariavel(2) = 2
             .m_nValor(2) = 1
@@ -33,7 +33,7 @@ Public Class ArquivoTests
         Assert.Equal({5, 2, 10}, {m.m_nA1(1), m.m_nA2(1), m.m_nBB(1)})
         Assert.Equal("00.00", m.m_strPt(1))
         Assert.Equal({True, True, False}, {m.getCheckAt(1, 1), m.getCheckAt(1, 2), m.getCheckAt(1, 3)})
-        Assert.Equal("Bomba ligada", m.m_strMsg(2))
+        Assert.Equal("Bomba: ligada 2", m.m_strMsg(2))
         Assert.Equal(4, m.m_nCjDx(2))
         Assert.Equal(2, m.m_nVariavel(2))
         Assert.Equal({False, True}, {m.getCheckAt(2, 1), m.getCheckAt(2, 2)})

@@ -11,15 +11,19 @@ Public Class ImpressaoTests
                      f.MSG.m_strMsg(1) = "Nivel # m"
                      f.MSG.setCheckAt(1, 1, True)
                      f.MSG.setCheckAt(1, 2, True)
-                     f.MSG.m_strMsg(2) = "Bomba ligada"
-                     f.MSG.setCheckAt(2, 2, True)
+                     f.MSG.m_strMsg(7) = "Bomba ligada"
+                     f.MSG.setCheckAt(7, 2, True)
                      IO.File.Delete(Printer.PagePath)
                      f.tsmImprimir.PerformClick()
                      Dim linhas() As String = IO.File.ReadAllLines(Printer.PagePath)
-                     Assert.Contains("X   X    -    -    -    -    -    -   " & vbTab & "Nivel # m", linhas.Single(Function(l) l.Contains("Nivel # m")))
-                     Assert.Contains(" -   X    -    -    -    -    -    -   " & vbTab & "Bomba ligada", linhas.Single(Function(l) l.Contains("Bomba ligada")))
-                     Assert.Contains(linhas, Function(l) l.EndsWith(vbTab & "5511999990001"))
-                     Assert.Contains(linhas, Function(l) l.EndsWith(vbTab & "5511999990002"))
+                     Dim nivel As String = linhas.Single(Function(l) l.Contains("Nivel # m"))
+                     Dim bomba As String = linhas.Single(Function(l) l.Contains("Bomba ligada"))
+                     Assert.Contains("X   X    -    -    -    -    -    -   " & vbTab & "Nivel # m", nivel)
+                     Assert.Contains(" -   X    -    -    -    -    -    -   " & vbTab & "Bomba ligada", bomba)
+                     Assert.StartsWith(vbTab & "  01" & vbTab, nivel)
+                     Assert.StartsWith(vbTab & "  07" & vbTab, bomba)
+                     Assert.Contains(vbTab & "  01" & vbTab & vbTab & "5511999990001", linhas)
+                     Assert.Contains(vbTab & "  02" & vbTab & vbTab & "5511999990002", linhas)
                  End Sub)
     End Sub
 

@@ -13,6 +13,16 @@ Public Class UnidadeTests
         Return d
     End Function
 
+    ''' <summary>Answers Altera Senha with the new PIN given in both fields.</summary>
+    Private Shared Function ComNovoPin(ByVal d As Dialogos, ByVal strNovo As String) As Dialogos
+        d.Quando(Of Global.DalbeRia.frmNewPin)(Sub(p)
+                                                   p.txtNovaSenha1.Text = strNovo
+                                                   p.txtNovaSenha2.Text = strNovo
+                                                   p.btnOK.PerformClick()
+                                               End Sub)
+        Return d
+    End Function
+
     <Fact>
     Sub GravarNovoELer_TrazAConfiguracaoDeVolta()
         Using u As New Unidade
@@ -38,6 +48,10 @@ Public Class UnidadeTests
                              .m_nVariavel(2) = 2
                              .m_nValor(2) = 1
                              .setCheckAt(2, 2, True)
+                             .m_strMsg(5) = "Alarme"
+                             .m_nEndDx(5) = 2
+                             .m_nVariavel(5) = 9
+                             .m_nValor(5) = 100
                          End With
                          Using d = ComPin(New Dialogos)
                              d.Resposta = Function(s) DialogResult.No
@@ -60,6 +74,7 @@ Public Class UnidadeTests
                              Assert.Equal("00.00", .m_strPt(1))
                              Assert.Equal({3, 1, 7}, {.m_nEndDx(1), .m_nVariavel(1), .m_nValor(1)})
                              Assert.Equal({2, 1}, {.m_nVariavel(2), .m_nValor(2)})
+                             Assert.Equal({2, 9, 100}, {.m_nEndDx(5), .m_nVariavel(5), .m_nValor(5)})
                              Assert.Equal("Celular", .m_strOrigem(1))
                          End With
                          Assert.Equal("Bomba ligada", f.lvwMsg.Items(1).SubItems(1).Text)
@@ -136,12 +151,7 @@ Public Class UnidadeTests
                          Using d = ComPin(New Dialogos, "1234")
                              f.tsmRun.PerformClick()
                          End Using
-                         Using d As New Dialogos
-                             d.Quando(Of Global.DalbeRia.frmNewPin)(Sub(p)
-                                                                        p.txtNovaSenha1.Text = "1111"
-                                                                        p.txtNovaSenha2.Text = "1111"
-                                                                        p.btnOK.PerformClick()
-                                                                    End Sub)
+                         Using d = ComNovoPin(New Dialogos, "1111")
                              f.tsmAlteraSenha.PerformClick()
                          End Using
                          Using d = ComPin(New Dialogos, "5678")
@@ -155,15 +165,17 @@ Public Class UnidadeTests
     End Sub
 
     <Fact>
-    Sub VersaoDoFirmware_MostraAVersaoDaUnidade()
+    Sub VersaoDoFirmware_DuasVezesComParidade_MostraAVersaoDaUnidade()
         Using u As New Unidade
             NaThread(Sub()
                          Dim f = Principal()
                          Porta(u.Porta)
+                         Config.Parity = "Par"
                          Using d As New Dialogos
                              f.tsmVersao.PerformClick()
-                             Assert.Single(d.Mensagens)
-                             Assert.StartsWith("FW teste 1.0", d.Mensagens(0))
+                             f.tsmVersao.PerformClick()
+                             Assert.Equal(2, d.Mensagens.Count)
+                             Assert.All(d.Mensagens, Sub(m) Assert.StartsWith("FW teste 1.0", m))
                          End Using
                      End Sub)
         End Using
@@ -220,12 +232,16 @@ Public Class UnidadeTests
     End Sub
 
     <Fact>
-    Sub NivelDoSinal_MostraONivelDaUnidade()
+    Sub NivelDoSinal_ComOPinDigitado_MostraONivelDaUnidade()
         Using u As New Unidade(18)
             NaThread(Sub()
                          Dim f = Principal()
-                         Porta(u.Porta)
-                         Using d = ComPin(New Dialogos)
+                         Porta(u.Porta, "1111")
+                         ' Altera Senha keeps the current PIN in the settings: the unit's is another.
+                         Using d = ComNovoPin(New Dialogos, "2468")
+                             f.tsmAlteraSenha.PerformClick()
+                         End Using
+                         Using d = ComPin(New Dialogos, "2468")
                              f.tsmSinal.PerformClick()
                              Assert.Empty(d.Mensagens)
                          End Using
@@ -234,7 +250,7 @@ Public Class UnidadeTests
                          Assert.Equal(18, n.ProgressBar1.Value)
                          n.btnOK.PerformClick()
                      End Sub)
-            Assert.Contains("<- 1234 CSQ", u.Log)
+            Assert.Contains("<- 2468 CSQ", u.Log)
         End Using
     End Sub
 
