@@ -119,7 +119,11 @@ Public Class frmDebug
             Case 0
 
                 txtRecv1.Text = ""
-                OpenPort()
+                If OpenPort() = False Then
+                    ' OpenPort has said why; the form closes instead of failing on every tick.
+                    Me.Close()
+                    Exit Sub
+                End If
                 SerialPort1.Write(My.Settings.PIN + " STA 1")
                 est_estado = 1
                 Timer1.Enabled = True
@@ -141,7 +145,7 @@ Public Class frmDebug
                     buffer(BytesRead) = ChrW(0)
 
                     ' Escreve o resultado da Leitura
-                    txtRecv1.AppendText(New String(buffer))
+                    txtRecv1.AppendText(New String(buffer, 0, BytesRead))
 
                 End If
 

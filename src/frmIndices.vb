@@ -228,7 +228,7 @@ error1:
                 ReDim Preserve ins(resp - 1)
             End If
 
-            If ins.Contains(strAnswer) Then
+            If resp > 0 AndAlso New String(ins).Contains(strAnswer) Then
                 Return True
             End If
         Next
@@ -351,7 +351,7 @@ error1:
         ' identificação do comando - 40001 a 40999
 
         Dim lvar As Long
-        lvar = cboVariavel.Text
+        lvar = Val(cboVariavel.Text) - 1
 
         strBuffer &= ChrW(HiByte(lvar))
         strBuffer &= ChrW(LoByte(lvar))
@@ -441,7 +441,7 @@ error1:
 
         Const LIMITE_FLAGS = 5
         Dim TextoSMS As String = ""
-        Dim i As Byte
+        Dim i As Integer
         Dim cont_flags As Integer
         Dim n_flag As Integer
 
@@ -451,7 +451,7 @@ error1:
 
         If (Mid(TextoSMS, 1, 1) = " ") AndAlso (Mid(TextoSMS, i, 1) <> " ") Then
 
-            txtSMS.Text = Mid(TextoSMS, i, 1)
+            txtSMS.Text = Mid(TextoSMS, 2)
             txtSMS.SelectionStart = 2
 
         End If

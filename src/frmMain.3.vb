@@ -10,7 +10,7 @@ Partial Public Class frmMain
         ' The calls to UpdateProgressBar below add up to 315: 4 base settings, 8 phones, 3
         ' options, 32 SMS, 96 in the POS/LIN/MSG loop, 8 PER, 160 in the SLG/SDG/ELG/EDG/PLS loop,
         ' and 4 at the end.
-        OpenProgressBar("Gravando configuração...", 350)
+        OpenProgressBar("Gravando configuração...", 315)
 
         ' ClosePort runs before OpenPort, so the open attempt always comes after a close.
         ClosePort()
@@ -169,28 +169,29 @@ Partial Public Class frmMain
             EnviaComando(My.Settings.PIN, "SMS32", My.Settings.SMS32)
 
             ' Format(iLoop, "00") pads to two digits. For example, 7 becomes "07", which gives
-            ' keys such as "POS07" in the same form as "SMS07".
+            ' keys such as "POS07" in the same form as "SMS07". Each message's POS, LIN and MSG
+            ' come from MSG in the same form as Grava sends them.
             For iLoop As Integer = 1 To 32
                 UpdateProgressBar("Mensagem POS " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "POS" & Format(iLoop, "00"), My.Settings.SMS32)
+                EnviaComando(My.Settings.PIN, "POS" & Format(iLoop, "00"), IIf(InStr(MSG.m_strMsg(iLoop), "#") > 0, Format(InStr(MSG.m_strMsg(iLoop), "#") - 1, "00") & " 08", "00 00"))
                 UpdateProgressBar("Mensagem LIN " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "LIN" & Format(iLoop, "00"), My.Settings.SMS32)
+                EnviaComando(My.Settings.PIN, "LIN" & Format(iLoop, "00"), Format(MSG.m_nA1(iLoop), "+000") & " " & Format(MSG.m_nA2(iLoop), "+000") & " " & Format(MSG.m_nBB(iLoop), "+000") & " " & posPT(iLoop))
                 UpdateProgressBar("Mensagem MSG " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "MSG" & Format(iLoop, "00"), My.Settings.SMS32)
+                EnviaComando(My.Settings.PIN, "MSG" & Format(iLoop, "00"), MontaStringTx(iLoop))
             Next
 
             For iLoop As Integer = 1 To 8
                 UpdateProgressBar("Mensagem PER " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "PER" & Format(iLoop, "00"), My.Settings.PER01)
+                EnviaComando(My.Settings.PIN, "PER" & Format(iLoop, "00"), My.Settings.Item("PER" & Format(iLoop, "00")))
             Next
 
             ' ELG, EDG and PLS are sent with an empty value for all 32 indices. SLG and SDG send
-            ' the same stored value for every index.
+            ' the stored value of each index.
             For iLoop As Integer = 1 To 32
                 UpdateProgressBar("Mensagem SLG " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "SLG" & Format(iLoop, "00"), My.Settings.SLG01)
+                EnviaComando(My.Settings.PIN, "SLG" & Format(iLoop, "00"), My.Settings.Item("SLG" & Format(iLoop, "00")))
                 UpdateProgressBar("Mensagem SDG " & Format(iLoop, "00") & "...")
-                EnviaComando(My.Settings.PIN, "SDG" & Format(iLoop, "00"), My.Settings.SDG01)
+                EnviaComando(My.Settings.PIN, "SDG" & Format(iLoop, "00"), My.Settings.Item("SDG" & Format(iLoop, "00")))
                 UpdateProgressBar("Mensagem ELG " & Format(iLoop, "00") & "...")
                 EnviaComando(My.Settings.PIN, "ELG" & Format(iLoop, "00"), "")
                 UpdateProgressBar("Mensagem EDG " & Format(iLoop, "00") & "...")

@@ -70,30 +70,30 @@ Erro:
                 frmIndices.txtSMS.Text = My.Settings.SMS01
                 frmIndices.lvwTelefones.Items.Clear()
                 frmIndices.lvwTelefones.Items.Add("1")
-                frmIndices.lvwTelefones.Items(1).SubItems.Add(My.Settings.TEL01)
+                frmIndices.lvwTelefones.Items(0).SubItems.Add(My.Settings.TEL01)
                 ' Only the low bit of each PER setting decides the checkbox.
-                frmIndices.lvwTelefones.Items(1).Checked = (My.Settings.PER01 And 1)
+                frmIndices.lvwTelefones.Items(0).Checked = (My.Settings.PER01 And 1)
                 frmIndices.lvwTelefones.Items.Add("2")
-                frmIndices.lvwTelefones.Items(2).SubItems.Add(My.Settings.TEL02)
-                frmIndices.lvwTelefones.Items(2).Checked = (My.Settings.PER02 And 1)
+                frmIndices.lvwTelefones.Items(1).SubItems.Add(My.Settings.TEL02)
+                frmIndices.lvwTelefones.Items(1).Checked = (My.Settings.PER02 And 1)
                 frmIndices.lvwTelefones.Items.Add("3")
-                frmIndices.lvwTelefones.Items(3).SubItems.Add(My.Settings.TEL03)
-                frmIndices.lvwTelefones.Items(3).Checked = (My.Settings.PER03 And 1)
+                frmIndices.lvwTelefones.Items(2).SubItems.Add(My.Settings.TEL03)
+                frmIndices.lvwTelefones.Items(2).Checked = (My.Settings.PER03 And 1)
                 frmIndices.lvwTelefones.Items.Add("4")
-                frmIndices.lvwTelefones.Items(4).SubItems.Add(My.Settings.TEL04)
-                frmIndices.lvwTelefones.Items(4).Checked = (My.Settings.PER04 And 1)
+                frmIndices.lvwTelefones.Items(3).SubItems.Add(My.Settings.TEL04)
+                frmIndices.lvwTelefones.Items(3).Checked = (My.Settings.PER04 And 1)
                 frmIndices.lvwTelefones.Items.Add("5")
-                frmIndices.lvwTelefones.Items(5).SubItems.Add(My.Settings.TEL05)
-                frmIndices.lvwTelefones.Items(5).Checked = (My.Settings.PER05 And 1)
+                frmIndices.lvwTelefones.Items(4).SubItems.Add(My.Settings.TEL05)
+                frmIndices.lvwTelefones.Items(4).Checked = (My.Settings.PER05 And 1)
                 frmIndices.lvwTelefones.Items.Add("6")
-                frmIndices.lvwTelefones.Items(6).SubItems.Add(My.Settings.TEL06)
-                frmIndices.lvwTelefones.Items(6).Checked = (My.Settings.PER06 And 1)
+                frmIndices.lvwTelefones.Items(5).SubItems.Add(My.Settings.TEL06)
+                frmIndices.lvwTelefones.Items(5).Checked = (My.Settings.PER06 And 1)
                 frmIndices.lvwTelefones.Items.Add("7")
-                frmIndices.lvwTelefones.Items(7).SubItems.Add(My.Settings.TEL07)
-                frmIndices.lvwTelefones.Items(7).Checked = (My.Settings.PER07 And 1)
+                frmIndices.lvwTelefones.Items(6).SubItems.Add(My.Settings.TEL07)
+                frmIndices.lvwTelefones.Items(6).Checked = (My.Settings.PER07 And 1)
                 frmIndices.lvwTelefones.Items.Add("8")
-                frmIndices.lvwTelefones.Items(8).SubItems.Add(My.Settings.TEL08)
-                frmIndices.lvwTelefones.Items(8).Checked = (My.Settings.PER08 And 1)
+                frmIndices.lvwTelefones.Items(7).SubItems.Add(My.Settings.TEL08)
+                frmIndices.lvwTelefones.Items(7).Checked = (My.Settings.PER08 And 1)
 
             ElseIf frmIndices.txtIndice.Text = "2" Then
                 frmIndices.txtSMS.Text = My.Settings.SMS02
@@ -513,8 +513,8 @@ Erro:
         OpenFileDialog1.Filter = "CellControlSoft MB Files (*.gsd)|*.gsd"
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' The path is set before loading. If loading fails, it still points at the chosen
-            ' file, and Resume Next goes on to redraw the list.
+            ' The path is set before loading. If loading fails, the handler clears it, so the next
+            ' save asks where to write, and Resume Next goes on to redraw the list.
             m_strPath = OpenFileDialog1.FileName
             ' This guards against the filter placeholder coming back as the file name.
             If m_strPath <> "*.gsd" Then
@@ -526,6 +526,7 @@ Erro:
 Erro:
 
         MsgBox("Erro " & Err.Number & ", " & Err.Description, MsgBoxStyle.Critical, "Erro")
+        m_strPath = ""
         Resume Next
     End Sub
 

@@ -27,6 +27,7 @@ Partial Public Class frmMain
                 Loop
             Catch exc As Exception
                 ClosePort()
+                frmProgressBar.Close()
                 MsgBox("Exception. Erro ao enviar comando para o equipamento.")
                 Return False
             End Try
@@ -59,16 +60,19 @@ Partial Public Class frmMain
                 Catch exc As System.ObjectDisposedException
                     ClosePort()
                     strWriter.Close()
+                    frmProgressBar.Close()
                     MsgBox("RX: Object Disposed Exception")
                     Return False
                 Catch exc As System.IO.IOException
                     ClosePort()
                     strWriter.Close()
+                    frmProgressBar.Close()
                     MsgBox("RX: IO Exception")
                     Return False
                 Catch exc As Exception
                     ClosePort()
                     strWriter.Close()
+                    frmProgressBar.Close()
                     MsgBox("RX: Exception")
                     Return False
                 End Try
@@ -83,6 +87,8 @@ Partial Public Class frmMain
             DesmontaStringDx()
 
             lvwMsgFillAll()
+        Else
+            frmProgressBar.Close()
         End If
 
     End Function
@@ -141,6 +147,7 @@ Partial Public Class frmMain
         Loop
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         UpdateProgressBar("Lendo arquivo...")
 
@@ -204,6 +211,7 @@ Partial Public Class frmMain
         UpdateProgressBar("Lendo SMS...")
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         ''' Lê SMS
         Do
@@ -246,6 +254,7 @@ Partial Public Class frmMain
         'Leitura das Msg Serial
         Dim ind_blank_line As Byte = 0
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
         Do
             strLine = FileReader.ReadLine
         Loop Until FileReader.EndOfStream = True Or InStr(strLine, "MSG:") > 0
@@ -296,6 +305,7 @@ Partial Public Class frmMain
 
         ''' Lê NUM
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
         Do
 
             strLine = FileReader.ReadLine
@@ -313,13 +323,14 @@ Partial Public Class frmMain
                 Exit Do
             ElseIf strLine = "1" Then
             End If
-        Loop
+        Loop Until FileReader.EndOfStream = True
 
         UpdateProgressBar("Lendo OTL...")
 
         ''' Lê Operadora
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         FileReader = FindBin(FileReader, "OTL:")
 
@@ -334,12 +345,13 @@ Partial Public Class frmMain
             End If
             ' The last non-blank line before CSD: becomes m_strOperadora.
             m_strOperadora = strLine
-        Loop
+        Loop Until FileReader.EndOfStream = True
 
         UpdateProgressBar("Lendo CSD...")
 
         ''' Lê CSD
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
         Do
 
             strLine = FileReader.ReadLine
@@ -369,6 +381,7 @@ Partial Public Class frmMain
         UpdateProgressBar("Lendo LIN...")
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         Do
 
@@ -429,6 +442,7 @@ Partial Public Class frmMain
 
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         FileReader = FindBin(FileReader, "DXQ:")
 
@@ -447,6 +461,7 @@ Partial Public Class frmMain
         UpdateProgressBar("Lendo DXA...")
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         Do
 
@@ -467,6 +482,7 @@ Partial Public Class frmMain
         UpdateProgressBar("Lendo ADD...")
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         Do
 
@@ -482,6 +498,7 @@ Partial Public Class frmMain
         UpdateProgressBar("Lendo BAU...")
 
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
+        FileReader.DiscardBufferedData()
 
         Do
 
@@ -676,7 +693,7 @@ err_handler:
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             m_strPath = SaveFileDialog1.FileName
             GSDSalva(m_strPath)
-            Exit Sub
+            If Err.Number = 0 Then Exit Sub
         End If
 
         If Err.Number <> 0 Then
@@ -714,7 +731,7 @@ err_handler:
         If frmNewPin.ShowDialog(Me) = DialogResult.OK Then
 
             ' The current PIN is stored and used to authenticate the command. The new PIN is sent
-            ' only when both entries match.
+            ' only when both entries match, and stored once the unit takes it.
             My.Settings.PIN = frmNewPin.txtSenhaAtual.Text
             Dim strNewPin As String = frmNewPin.txtNovaSenha1.Text
             Dim strNewPin1 As String = frmNewPin.txtNovaSenha2.Text
@@ -723,6 +740,7 @@ err_handler:
                 If OpenPort() Then
                     UpdateProgressBar("Alterando senha...")
                     If EnviaComando(My.Settings.PIN, "PIN", strNewPin) Then
+                        My.Settings.PIN = strNewPin
                         MsgBox("Senha alterada com sucesso!")
                     Else
                         MsgBox("Falha no comando. Senha náo foi alterada.")

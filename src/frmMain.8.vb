@@ -106,6 +106,7 @@ Partial Public Class frmMain
 
         'Le o hardware
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "[Hardware]") > 0
@@ -117,6 +118,7 @@ Partial Public Class frmMain
 
         'Le nome do protocolo
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "[Protocolo]") > 0
@@ -128,6 +130,7 @@ Partial Public Class frmMain
 
         'Le os telefones
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "[ListaTelefones]") > 0
@@ -240,6 +243,7 @@ Partial Public Class frmMain
         Loop
 
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "[IO]") > 0
@@ -347,6 +351,7 @@ Partial Public Class frmMain
 
         'variáveis CTR
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "Ctr:") > 0
@@ -375,11 +380,13 @@ Partial Public Class frmMain
 
         'Pulso
         sr.BaseStream.Seek(0, SeekOrigin.Begin)
+        sr.DiscardBufferedData()
         Do
             strAux = sr.ReadLine()
         Loop Until sr.EndOfStream() Or InStr(strAux, "Pulso:") > 0
 
-        If Not sr.EndOfStream() Then
+        ' "Pulso:" is the last line GSDSalva writes, so it is read whenever it was found.
+        If InStr(strAux, "Pulso:") > 0 Then
             pos = 1
 
             For y = 1 To 32
@@ -425,7 +432,8 @@ Partial Public Class frmMain
 
     Private Sub tsbAbrir_Click(sender As Object, e As EventArgs) Handles tsbAbrir.Click
         ' An error shows its number and text, then execution resumes at the next statement. Fields
-        ' already read from the file keep their new values.
+        ' already read from the file keep their new values, but no file is current, so the next
+        ' save asks where to write.
         On Error GoTo trata
 
         If m_strPath <> "" Then
@@ -461,6 +469,7 @@ Partial Public Class frmMain
         Exit Sub
 trata:
         MsgBox("Erro " & Err.Number & ", " & Err.Description, MsgBoxStyle.Critical, "Erro")
+        m_strPath = ""
         Resume Next
 
     End Sub

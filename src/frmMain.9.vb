@@ -27,7 +27,7 @@ Partial Public Class frmMain
             Dim strPerm As String = ""
             For c As Byte = 1 To 8
                 If MSG.getCheckAt(i, c) Then
-                    strPerm = strPerm & "X   "
+                    strPerm = strPerm & " X   "
                 Else
                     strPerm = strPerm & " -   "
                 End If
@@ -125,7 +125,7 @@ Erro:
         If Baixa_Versao(arquivoLocal, arquivoFTP) Then
             arquivo_versao_remoto = LeVersao(arquivoLocal)
             arquivo_versao_remoto = Trim(arquivo_versao_remoto)
-            If arquivo_versao_remoto <> "" And versao_atual_softMB < arquivo_versao_remoto Then
+            If arquivo_versao_remoto <> "" AndAlso New Version(versao_atual_softMB) < New Version(arquivo_versao_remoto) Then
                 If MsgBox("Existe uma versao mais recente para download. Voce deseja atualizar seu programa?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Dim arquivoInstal As String
                     arquivoInstal = System.IO.Path.GetTempPath & "/" & LeNomeArquivoRemoto(arquivoLocal)

@@ -30,10 +30,12 @@ Public Class frmTelefones
         Dim lvwItem = lvwTelefones.SelectedItems(0)
         frmEditaTelefone.txtIndice.Text = lvwItem.Text
         frmEditaTelefone.txtTelefone.Text = lvwItem.SubItems(1).Text
-        ' Only the list row changes here; m_strTelefone is not written.
+        ' As with Edita, the number goes into m_strTelefone and the list is filled again.
         If frmEditaTelefone.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             lvwItem.Text = frmEditaTelefone.txtIndice.Text
             lvwItem.SubItems(1).Text = frmEditaTelefone.txtTelefone.Text
+            frmMain.m_strTelefone(lvwItem.Text) = lvwItem.SubItems(1).Text
+            Call fillTelefones()
 
 
         End If

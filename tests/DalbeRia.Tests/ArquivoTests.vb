@@ -48,6 +48,14 @@ Public Class ArquivoTests
         NaThread(Sub()
                      Dim f = Principal()
                      Preenche(f)
+                     ' A full table outgrows the reader's buffer: each section is looked for anew.
+                     For i = 3 To 8
+                         f.m_strTelefone(i) = "551199999000" & i
+                     Next
+                     For i = 4 To 32
+                         f.MSG.m_strMsg(i) = "Alarme de nivel " & Format(i, "00") & "!!"
+                     Next
+                     f.MSG.m_nPulso(2) = 3
                      Dim strArq As String = IO.Path.GetTempFileName()
                      Chama(f, "GSDSalva", strArq)
                      f.tsmNovo.PerformClick()
@@ -57,6 +65,7 @@ Public Class ArquivoTests
                      Chama(f, "GSDCarrega", strArq)
                      Chama(f, "lvwMsgFillAll")
                      ConfereMensagens(f.MSG)
+                     Assert.Equal({"Alarme de nivel 32!!", "3"}, {f.MSG.m_strMsg(32), CStr(f.MSG.m_nPulso(2))})
                      Assert.Equal("5511999990002", f.m_strTelefone(2))
                      Assert.Equal("Nivel # m", f.lvwMsg.Items(0).SubItems(1).Text)
                      Assert.Equal("ON", f.lvwMsg.Items(0).SubItems(3).Text)

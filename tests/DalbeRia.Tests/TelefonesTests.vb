@@ -6,9 +6,9 @@ Public Class TelefonesTests
         NaThread(Sub()
                      Dim f = Principal()
                      Config.totalTelefones = 8
-                     Dim strNaLista As String = ""
+                     Dim strNaLista As String = "", strDuploClique As String = ""
                      ' One entry a time the dialog is found open: a refused one must leave it open.
-                     Dim numeros As New Queue(Of String)({"12a4", "", "5551234"})
+                     Dim numeros As New Queue(Of String)({"12a4", "", "5551234", "5552222"})
                      Using d As New Dialogos
                          d.Quando(Of Global.DalbeRia.frmEditaTelefone)(Sub(x)
                                                                            x.txtTelefone.Text = numeros.Dequeue()
@@ -18,6 +18,11 @@ Public Class TelefonesTests
                                                                        x.lvwTelefones.Items(0).Selected = True
                                                                        x.btnEdita.PerformClick()
                                                                        strNaLista = x.lvwTelefones.Items(0).SubItems(1).Text
+                                                                       ' A double click edits a phone as Edita does.
+                                                                       x.lvwTelefones.Items(0).Selected = False
+                                                                       x.lvwTelefones.Items(1).Selected = True
+                                                                       Chama(x, "lvwTelefones_DoubleClick", x.lvwTelefones, EventArgs.Empty)
+                                                                       strDuploClique = f.m_strTelefone(2)
                                                                        x.btnOK.PerformClick()
                                                                    End Sub)
                          f.tsbTelefones.PerformClick()
@@ -26,6 +31,7 @@ Public Class TelefonesTests
                      Assert.Empty(numeros)
                      Assert.Equal("5551234", strNaLista)
                      Assert.Equal("5551234", f.m_strTelefone(1))
+                     Assert.Equal("5552222", strDuploClique)
                  End Sub)
     End Sub
 

@@ -91,6 +91,23 @@ Public Class UnidadeTests
     End Sub
 
     <Fact>
+    Sub Ler_RespostaCortadaAntesDeOTL_AvisaSemTravar()
+        NaThread(Sub()
+                     Dim f = Principal()
+                     Dim strArq As String = Microsoft.VisualBasic.FileIO.SpecialDirectories.MyDocuments & "/rxcellcontrol.txt"
+                     IO.File.WriteAllText(strArq, "Fones:" & vbCrLf & "5551234" & vbCrLf & "Permissoes:" & vbCrLf & "1" & vbCrLf &
+                                          "SMS:" & vbCrLf & "Alarme" & vbCrLf & "MSG:" & vbCrLf &
+                                          String.Concat(Enumerable.Repeat(Space(13) & vbCrLf, 32)) & "NUM:" & vbCrLf & "0" & vbCrLf)
+                     Using d As New Dialogos
+                         Chama(f, "ler_temp")
+                         Assert.Single(d.Mensagens)
+                     End Using
+                     Assert.Equal("5551234", f.m_strTelefone(1))
+                     Assert.False(IO.File.Exists(strArq))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Sub AlteraSenha_AUnidadePassaAAceitarSoONovoPin()
         Using u As New Unidade
             NaThread(Sub()
@@ -106,6 +123,7 @@ Public Class UnidadeTests
                              f.tsmAlteraSenha.PerformClick()
                              Assert.Equal({"Senha alterada com sucesso!"}, d.Mensagens)
                          End Using
+                         Assert.Equal("4321", Config.PIN)
 
                          ' Gravar with the old PIN ends in the program's error and changes nothing.
                          Dim nAntes As Integer = u.Log.Length
@@ -186,6 +204,19 @@ Public Class UnidadeTests
         Using u As New Unidade
             NaThread(Sub()
                          Dim f = Principal()
+                         ' Without a port it says so once and closes.
+                         Porta("")
+                         Using d = ComPin(New Dialogos)
+                             f.tsmDebug.PerformClick()
+                             Dim fim = DateTime.Now.AddSeconds(2)
+                             Do While DateTime.Now < fim
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(20)
+                             Loop
+                             Assert.Equal({"Porta serial nao configurada!"}, d.Mensagens)
+                         End Using
+                         Assert.False(Forms.frmDebug.Visible)
+
                          Porta(u.Porta)
                          Using d = ComPin(New Dialogos)
                              f.tsmDebug.PerformClick()
@@ -223,6 +254,11 @@ Public Class UnidadeTests
                                                                      End Sub)
                              Chama(f, "lvwMsg_DoubleClick", f.lvwMsg, EventArgs.Empty)
                              Assert.Equal({"Mensagem Enviada!"}, d.Mensagens)
+                             ' A unit that does not answer is a failure.
+                             u.Pausa()
+                             d.Mensagens.Clear()
+                             Chama(f, "lvwMsg_DoubleClick", f.lvwMsg, EventArgs.Empty)
+                             Assert.Equal({TIMEOUT, "Falha no comando! Mensagem não foi enviada."}, d.Mensagens)
                          End Using
                      End Sub)
             ' Address 0, Write Single Register, register 0 (variable 1 less one), value 0, CRC.
@@ -237,10 +273,11 @@ Public Class UnidadeTests
             NaThread(Sub()
                          Dim f = Principal()
                          Porta(u.Porta, "1111")
-                         ' Altera Senha keeps the current PIN in the settings: the unit's is another.
                          Using d = ComNovoPin(New Dialogos, "2468")
                              f.tsmAlteraSenha.PerformClick()
                          End Using
+                         ' The PIN stored is another than the unit's: the one typed counts.
+                         Config.PIN = "1111"
                          Using d = ComPin(New Dialogos, "2468")
                              f.tsmSinal.PerformClick()
                              Assert.Empty(d.Mensagens)
