@@ -82,6 +82,16 @@ Class Dialogos
         m_acoes(GetType(T)) = Sub(f) acao(DirectCast(f, T))
     End Sub
 
+    ''' <summary>Answers the program's file dialog (Mono's own dialog form) with a path.</summary>
+    Sub Arquivo(ByVal dialogo As FileDialog, ByVal strCaminho As String)
+        Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialogo)
+        m_acoes(GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")) =
+            Sub(f)
+                campo("fileNameComboBox").Text = strCaminho
+                campo("openSaveButton").PerformClick()
+            End Sub
+    End Sub
+
     Private Sub Proximo()
         m_timer = New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler m_timer.Tick, AddressOf Tick

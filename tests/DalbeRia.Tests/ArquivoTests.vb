@@ -74,6 +74,33 @@ Public Class ArquivoTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub AbrirOuSalvarComoQueFalham_NaoPassamPorFeitos()
+        NaThread(Sub()
+                     Dim f = Principal()
+                     Dim strArq As String = IO.Path.GetTempFileName()
+                     Dim strRuim As String = "[Local]" & vbCrLf & "Port: /tmp/x" & vbCrLf & "Baud:4" & vbCrLf & "EnderecoLocal:1" & vbCrLf & "BaudrateLocal:x" & vbCrLf
+                     IO.File.WriteAllText(strArq, strRuim)
+                     Using d As New Dialogos
+                         d.Resposta = Function(s) If(s.StartsWith("Ainda"), DialogResult.No, DialogResult.OK)
+                         d.Arquivo(f.OpenFileDialog1, strArq)
+                         f.tsmAbrir.PerformClick()
+                         ' The file that failed to open is not the one Salvar writes over.
+                         f.tsmSalvar.PerformClick()
+                         Assert.Equal(2, d.Mensagens.Count)
+                         Assert.StartsWith("Ainda não há arquivos", d.Mensagens(1))
+                     End Using
+                     Assert.Equal(strRuim, IO.File.ReadAllText(strArq))
+                     IO.File.Delete(strArq)
+
+                     Using d As New Dialogos
+                         d.Arquivo(f.SaveFileDialog1, "/proc/teste.gsd")
+                         f.tsmSalvarComo.PerformClick()
+                         Assert.StartsWith("Erro", d.Mensagens.Single())
+                     End Using
+                 End Sub)
+    End Sub
+
     <Theory>
     <InlineData("38400")>
     <InlineData("115200")>
