@@ -1,5 +1,3 @@
-Imports Commun
-
 Imports System.Xml.Serialization
 Imports System.IO
 
