@@ -178,7 +178,7 @@ Trata_Erro:
 
         ' Resume Next goes on after the failing statement, so the rest of the step, such as
         ' re-enabling the timer, still runs.
-        sMsgErro = sRaia & ": " & CStr(Err.Number) & " " & Err.Description
+        sMsgErro = sRaia & ": " & Err.Number & " " & Err.Description
         MsgBox(sMsgErro, , sRaia)
         Resume Next
 

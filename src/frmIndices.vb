@@ -88,7 +88,7 @@ FimEnvia:
         Exit Sub
 
 error1:
-        MsgBox("Erro " & CStr(Err.Number) & ", " & Err.Description, vbCritical, "Erro")
+        MsgBox("Erro " & Err.Number & ", " & Err.Description, vbCritical, "Erro")
         ClosePort()
     End Sub
 
@@ -293,7 +293,7 @@ error1:
 
         'Byte 1 - Endereço do Dispositivo
         strBuffer &= ChrW(cboCjDxNet.Text)
-        calccks(CByte(Val(cboCjDxNet.Text)))
+        calccks(Val(cboCjDxNet.Text))
 
         'Byte 2 - Função Write Single Register (0x06)
         strBuffer &= Chr(6)
@@ -316,7 +316,7 @@ error1:
             'Byte 6 - Value Lo
 
             Dim vl As Long
-            vl = CLng(cboValor.Text)
+            vl = cboValor.Text
 
             strBuffer &= ChrW(HiByte(vl))
             strBuffer &= ChrW(LoByte(vl))
@@ -339,7 +339,7 @@ error1:
 
         'Byte 1 - Endereço do Dispositivo
         strBuffer &= "" & ChrW(cboCjDxNet.Text)
-        calccks(CByte(Val(cboCjDxNet.Text)))
+        calccks(Val(cboCjDxNet.Text))
 
         'Byte 2 - Função Read Holding Registers (0x03)
         strBuffer &= Chr(3)

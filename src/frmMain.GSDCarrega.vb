@@ -79,7 +79,7 @@ Partial Public Class frmMain
 
         strAux = sr.ReadLine()
         pos = InStrRev(strAux, "BaudrateLocal:")
-        cmbBaudRate.SelectedIndex = CInt(Mid$(strAux, pos + 14))
+        cmbBaudRate.SelectedIndex = Mid$(strAux, pos + 14)
 
         strAux = sr.ReadLine()
         pos = InStrRev(strAux, "ParidadeLocal:")

@@ -265,8 +265,8 @@ Partial Public Class frmMain
         ' DXQ frame: 1, 4, 0, count, then CRC low and high. The first two bytes are not included
         ' in the CRC.
         strRet = strRet & Chr(&H1) & Chr(&H4)
-        strRet = strRet & Chr(CByte(nValor))
-        calccks(CByte(nValor))
+        strRet = strRet & Chr(nValor)
+        calccks(nValor)
 
         '--- DX01 Indice de medidas
         nValor = 12 '6 Qtd.para 1200 bps, 12 Qtd.para 2400 bps
@@ -285,10 +285,10 @@ Partial Public Class frmMain
 
         ' DXA frame: 2, 4, 165, 254, then CRC low and high, with the CRC covering only 165 and
         ' 254.
-        strRet = strRet & Chr(CByte(2)) & Chr(CByte(4))
-        strRet = strRet & Chr(CByte(165))
+        strRet = strRet & Chr(2) & Chr(4)
+        strRet = strRet & Chr(165)
         calccks(165)
-        strRet = strRet & Chr(CByte(254))
+        strRet = strRet & Chr(254)
         calccks(254)
         strRet = strRet & Chr(LoByte(cks))
         strRet = strRet & Chr(HiByte(cks))
@@ -484,7 +484,7 @@ Partial Public Class frmMain
             End If
             SerialPort1.DataBits = 8
             ' The setting holds the numeric value of the StopBits enumeration.
-            SerialPort1.StopBits = CType(My.Settings.Stopbits, IO.Ports.StopBits)
+            SerialPort1.StopBits = My.Settings.Stopbits
             SerialPort1.Handshake = IO.Ports.Handshake.None
             SerialPort1.DtrEnable = True
             SerialPort1.ReadTimeout = 3000
@@ -528,8 +528,8 @@ Partial Public Class frmMain
         nValor = 0
 
         ' ACK frame: 2, 3, 6, then CRC low and high. Only the byte 6 is fed into the CRC.
-        strRet = strRet & Chr(CByte(2)) & Chr(CByte(3))
-        strRet = strRet & Chr(CByte(6))
+        strRet = strRet & Chr(2) & Chr(3)
+        strRet = strRet & Chr(6)
         cChecksum = calccks(6)
 
         strRet = strRet & Chr(LoByte(cks))
@@ -540,7 +540,7 @@ Partial Public Class frmMain
     ''' Keeps bits 0 to 7 of the value.
     ''' </summary>
     Public Function LoByte(ByVal Val As Long) As Byte
-        Return CByte(Val And 255)
+        Return Val And 255
     End Function
     ''' <summary>
     ''' Returns bits 8 to 15 of the value.
@@ -549,7 +549,7 @@ Partial Public Class frmMain
         If Val = 0 Then
             Return 0
         Else
-            Return CByte((Val \ 256) And 255)
+            Return (Val \ 256) And 255
         End If
     End Function
     ''' <summary>
