@@ -107,7 +107,6 @@ Public Class frmDebug
         On Error GoTo Trata_Erro
         Dim buffer(256) As Char
         Dim BytesRead As Integer
-        Dim sMsgErro As String
 
         ' The timer stays off while a step runs and each state turns it back on, so ticks never
         ' overlap.
@@ -178,8 +177,7 @@ Trata_Erro:
 
         ' Resume Next goes on after the failing statement, so the rest of the step, such as
         ' re-enabling the timer, still runs.
-        sMsgErro = sRaia & ": " & Err.Number & " " & Err.Description
-        MsgBox(sMsgErro, , sRaia)
+        MsgBox(sRaia & ": " & Err.Number & " " & Err.Description, , sRaia)
         Resume Next
 
     End Sub

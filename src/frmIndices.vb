@@ -137,13 +137,11 @@ error1:
     End Function
 
     Private Function EnviaComando(ByVal strPin As String, ByVal strCmd As String, ByVal strParameter As String) As Boolean
-        Dim strTXSend As String
         Dim SC As Integer
 
         For SC = 1 To 3
             Try
-                strTXSend = strPin & " " & strCmd & " " & strParameter
-                SerialPort1.Write(strTXSend)
+                SerialPort1.Write(strPin & " " & strCmd & " " & strParameter)
 
                 Do While SerialPort1.BytesToWrite > 0
                     Threading.Thread.Sleep(1)
@@ -183,18 +181,15 @@ error1:
     End Function
 
     Private Function EnviaBytes(ByVal strCmd As String, ByVal strAnswer As String) As Boolean
-        Dim strTX As String
         Dim SC As Integer
         Dim resp As Integer
 
 
         For SC = 1 To 3
             Try
-                strTX = strCmd
-
                 Dim txb() As Byte
 
-                txb = System.Text.UnicodeEncoding.Unicode.GetBytes(strTX)
+                txb = System.Text.UnicodeEncoding.Unicode.GetBytes(strCmd)
 
                 For i = 0 To txb.Length - 1 Step 2
                     SerialPort1.Write(txb, i, 1)

@@ -11,8 +11,6 @@ Partial Public Class frmMain
         Dim i, j As Byte
         Dim nParametro As Double
         Dim strParametro As String
-        Dim strParamDXQ As String
-        Dim strParamDXA As String
 
         ' The PIN is prefixed to every command and must be exactly four characters long.
         If Len(My.Settings.PIN) <> 4 Then
@@ -131,11 +129,10 @@ Partial Public Class frmMain
             Next
             ' Gravação das mensagens
             For i = 1 To 32
-                Dim strVar As String = MSG.m_strMsg(i)
                 UpdateProgressBar("Gravando SMS" & Format(i, "00") & "...")
                 ' A message of a single space is sent as an empty parameter, which leaves that
                 ' slot blank on the unit.
-                If strVar = " " Then
+                If MSG.m_strMsg(i) = " " Then
                     If EnviaComando(My.Settings.PIN, "SMS" & Format(i, "00"), "") = False Then
                         CloseProgressBar()
                         ClosePort()
@@ -195,16 +192,14 @@ Partial Public Class frmMain
                 Application.DoEvents()
             Next
             UpdateProgressBar("Gravando DXQ...")
-            strParamDXQ = MontaDXQ()
-            If EnviaComando(My.Settings.PIN, "DXQ", strParamDXQ) = False Then
+            If EnviaComando(My.Settings.PIN, "DXQ", MontaDXQ()) = False Then
                 CloseProgressBar()
                 ClosePort()
                 MsgBox("Erro na configuração do CellControl")
                 Exit Sub
             End If
             UpdateProgressBar("Gravando DXA...")
-            strParamDXA = MontaDXA()
-            If EnviaComando(My.Settings.PIN, "DXA", strParamDXA) = False Then
+            If EnviaComando(My.Settings.PIN, "DXA", MontaDXA()) = False Then
                 CloseProgressBar()
                 ClosePort()
                 MsgBox("Erro na configuração do CellControl")
@@ -255,7 +250,6 @@ Partial Public Class frmMain
     End Function
     Private Function MontaDXQ() As String
         Dim strRet As String
-        Dim cChecksum As Byte
         Dim nValor As Integer
 
         '--- DX01 Data proxima medida
@@ -271,7 +265,7 @@ Partial Public Class frmMain
         '--- DX01 Indice de medidas
         nValor = 12 '6 Qtd.para 1200 bps, 12 Qtd.para 2400 bps
         strRet = strRet & Chr(nValor)
-        cChecksum = calccks(nValor)
+        calccks(nValor)
         strRet = strRet & Chr(LoByte(cks))
         strRet = strRet & Chr(HiByte(cks))
         MontaDXQ = strRet
@@ -279,7 +273,6 @@ Partial Public Class frmMain
 
     Private Function MontaDXA() As String
         Dim strRet As String
-        Dim cChecksum As Byte
 
         cks = &HFFFF
 
@@ -304,7 +297,6 @@ Partial Public Class frmMain
         Dim strRet As String
         Dim nValor As Integer
         Dim nTotValor As Long
-        Dim cChecksum As Byte
 
         '--- Código do fabricante
         cks = &HFFFF
@@ -324,7 +316,7 @@ Partial Public Class frmMain
         '--- DX04 Propriedades
         nValor = 1
         strRet = strRet & Chr(nValor)
-        cChecksum = calccks(nValor)
+        calccks(nValor)
 
         '--- DX05 Valor Decimal
         nTotValor = MSG.m_nValor(i)
@@ -349,12 +341,10 @@ Partial Public Class frmMain
     Private Function EnviaComando(ByVal strPin As String, ByVal strCmd As String, ByVal strParameter As String) As Boolean
         Dim nTryCount As Integer = 1
         Do
-            Dim strMsgOut As String
             Try
                 ' The command is the PIN, the command name and the parameter, separated by single
                 ' spaces, with no terminator added.
-                strMsgOut = strPin & " " & strCmd & " " & strParameter
-                SerialPort1.Write(strMsgOut)
+                SerialPort1.Write(strPin & " " & strCmd & " " & strParameter)
                 ' Waits until the whole command has left the driver buffer, so the reply delay is
                 ' measured from the end of transmission.
                 While SerialPort1.BytesToWrite > 0
@@ -395,10 +385,8 @@ Partial Public Class frmMain
     Private Function EnviaBytes(ByVal strCmd As String, ByVal strAnswer As String) As Boolean
         Dim nTryCount As Integer = 1
         Do
-            Dim strMsgOut As String
             Try
-                strMsgOut = strCmd
-                SerialPort1.Write(strMsgOut)
+                SerialPort1.Write(strCmd)
                 While SerialPort1.BytesToWrite > 0
                     ' Wait
                     Threading.Thread.Sleep(1)
@@ -518,19 +506,16 @@ Partial Public Class frmMain
 #Region "CRC e Checksum"
     Public Function MontaACK() As String
         Dim strRet As String
-        Dim cChecksum As Byte
-        Dim nValor As Integer
 
 
         '--- Código do fabricante
         cks = &HFFFF
         strRet = ""
-        nValor = 0
 
         ' ACK frame: 2, 3, 6, then CRC low and high. Only the byte 6 is fed into the CRC.
         strRet = strRet & Chr(2) & Chr(3)
         strRet = strRet & Chr(6)
-        cChecksum = calccks(6)
+        calccks(6)
 
         strRet = strRet & Chr(LoByte(cks))
         strRet = strRet & Chr(HiByte(cks))

@@ -117,8 +117,7 @@ Erro:
         Dim arquivoLocal As String
         Dim arquivoFTP As String
         FreeFile()
-        Dim versao_atual_softMB As String = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build & "." & My.Application.Info.Version.Revision
-        versao_atual_softMB = My.Application.Info.Version.ToString
+        Dim versao_atual_softMB As String = My.Application.Info.Version.ToString
         arquivoLocal = System.IO.Path.GetTempPath & "\" & "versaorede.xml"
         arquivoFTP = "http://www.updates.example/downloads/softwares/CellControlSoft/versao_dalberia.xml"
 
@@ -171,9 +170,7 @@ Erro:
         On Error GoTo Erro
 
         Dim arquivo = New System.Xml.XmlDocument
-        Dim strCaminho As String
-        strCaminho = strNomeArquivo
-        arquivo.Load(strCaminho)
+        arquivo.Load(strNomeArquivo)
         Dim strVersao As String
         strVersao = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Versao").InnerText)
         Dim strArquivoFTP As String
@@ -189,9 +186,7 @@ Erro:
         On Error GoTo Erro
 
         Dim arquivo = New System.Xml.XmlDocument
-        Dim strCaminho As String
-        strCaminho = strNomeArquivo
-        arquivo.Load(strCaminho)
+        arquivo.Load(strNomeArquivo)
         Dim strVersao As String
         strVersao = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Versao").InnerText)
         Dim strArquivoFTP As String

@@ -6,7 +6,6 @@ Partial Public Class frmMain
 
 
     Private Function Ler()
-        Dim strComando As String
         Dim bytTemp() As Char
         Dim strWriter As StreamWriter
         Dim bytLeidos As Integer
@@ -18,8 +17,7 @@ Partial Public Class frmMain
         If OpenPort() Then
 
             Try
-                strComando = My.Settings.PIN & " LTA"
-                SerialPort1.Write(strComando)
+                SerialPort1.Write(My.Settings.PIN & " LTA")
                 ' Waits until the command has left the output buffer before the reply is
                 ' collected.
                 Do While SerialPort1.BytesToWrite > 0
@@ -684,8 +682,7 @@ err_handler:
         If m_strPath <> "" Then
             ' Only the file name part of the last path is offered, and the dialog starts in My
             ' Documents.
-            Dim strName As String = Mid(m_strPath, (InStrRev(m_strPath, "\") + 1))
-            SaveFileDialog1.FileName = strName
+            SaveFileDialog1.FileName = Mid(m_strPath, (InStrRev(m_strPath, "\") + 1))
         Else
             SaveFileDialog1.FileName = "*.gsd"
         End If

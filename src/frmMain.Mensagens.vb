@@ -34,10 +34,8 @@ Partial Public Class frmMain
             'Salva no arquivo aberto
             GSDSalva(m_strPath)
         Else
-            Dim key As String
             If m_strPath <> "" Then
-                key = Mid$(m_strPath, InStrRev(m_strPath, "/"))
-                SaveFileDialog1.FileName = key
+                SaveFileDialog1.FileName = Mid$(m_strPath, InStrRev(m_strPath, "/"))
             Else
                 SaveFileDialog1.FileName = "*.gsd"
             End If

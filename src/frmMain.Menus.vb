@@ -238,9 +238,7 @@ Partial Public Class frmMain
             GSDSalva(m_strPath)
         Else
             If m_strPath <> "" Then
-                Dim strNome As String
-                strNome = Mid(m_strPath, InStrRev(m_strPath, "/"))
-                SaveFileDialog1.FileName = strNome
+                SaveFileDialog1.FileName = Mid(m_strPath, InStrRev(m_strPath, "/"))
             Else
                 SaveFileDialog1.FileName = "*.gsd"
             End If
@@ -261,12 +259,9 @@ SalvarErro:
     End Sub
 
     Private Sub tsmGravar_Click(sender As Object, e As EventArgs) Handles tsmGravar.Click
-        Dim result As DialogResult
-
         frmPin.txtPin.Text = My.Settings.PIN
 
-        result = frmPin.ShowDialog(Me)
-        If result = System.Windows.Forms.DialogResult.OK Then
+        If frmPin.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
 
             ' The PIN is kept only when the dialog returns OK.
             My.Settings.PIN = frmPin.txtPin.Text
