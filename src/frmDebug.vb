@@ -103,7 +103,7 @@ Public Class frmDebug
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim sRaia As String = "mnuDepurar_Click"
+        Dim sRotina As String = "mnuDepurar_Click"
         On Error GoTo Trata_Erro
         Dim buffer(256) As Char
         Dim BytesRead As Integer
@@ -177,7 +177,7 @@ Trata_Erro:
 
         ' Resume Next goes on after the failing statement, so the rest of the step, such as
         ' re-enabling the timer, still runs.
-        MsgBox(sRaia & ": " & Err.Number & " " & Err.Description, , sRaia)
+        MsgBox(sRotina & ": " & Err.Number & " " & Err.Description, , sRotina)
         Resume Next
 
     End Sub

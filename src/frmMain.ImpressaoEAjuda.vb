@@ -115,21 +115,21 @@ Erro:
     Private Sub VerificaAtualizaçõesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerificaAtualizaçõesToolStripMenuItem.Click
         Dim arquivo_versao_remoto As String
         Dim arquivoLocal As String
-        Dim arquivoFTP As String
+        Dim arquivoRemoto As String
         FreeFile()
         Dim versao_atual_softMB As String = My.Application.Info.Version.ToString
         arquivoLocal = System.IO.Path.GetTempPath & "\" & "versaorede.xml"
-        arquivoFTP = "http://www.updates.example/downloads/softwares/CellControlSoft/versao_dalberia.xml"
+        arquivoRemoto = "http://www.updates.example/downloads/softwares/CellControlSoft/versao_dalberia.xml"
 
-        If Baixa_Versao(arquivoLocal, arquivoFTP) Then
+        If Baixa_Versao(arquivoLocal, arquivoRemoto) Then
             arquivo_versao_remoto = LeVersao(arquivoLocal)
             arquivo_versao_remoto = Trim(arquivo_versao_remoto)
             If arquivo_versao_remoto <> "" AndAlso New Version(versao_atual_softMB) < New Version(arquivo_versao_remoto) Then
                 If MsgBox("Existe uma versao mais recente para download. Voce deseja atualizar seu programa?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Dim arquivoInstal As String
                     arquivoInstal = System.IO.Path.GetTempPath & "/" & LeNomeArquivoRemoto(arquivoLocal)
-                    arquivoFTP = "http://www.updates.example/downloads/softwares/CellControlSoft/" & LeNomeArquivoRemoto(arquivoLocal)
-                    If Baixa_Versao(arquivoInstal, arquivoFTP) Then
+                    arquivoRemoto = "http://www.updates.example/downloads/softwares/CellControlSoft/" & LeNomeArquivoRemoto(arquivoLocal)
+                    If Baixa_Versao(arquivoInstal, arquivoRemoto) Then
                         If MsgBox("O programa precisa ser fechado para completar a instalação. Voce deseja continuar?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                             Me.Close()
                             Shell(arquivoInstal, AppWinStyle.NormalFocus)
@@ -155,10 +155,10 @@ Erro:
     End Sub
 
 
-    Function Baixa_Versao(ByVal arquivoLocal As String, ByVal arquivoFTP As String) As Boolean
+    Function Baixa_Versao(ByVal arquivoLocal As String, ByVal arquivoRemoto As String) As Boolean
         Dim Downloader As New System.Net.WebClient
         On Error GoTo Erro
-        Downloader.DownloadFile(arquivoFTP, arquivoLocal)
+        Downloader.DownloadFile(arquivoRemoto, arquivoLocal)
         Return True
 
 Erro:
@@ -173,8 +173,8 @@ Erro:
         arquivo.Load(strNomeArquivo)
         Dim strVersao As String
         strVersao = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Versao").InnerText)
-        Dim strArquivoFTP As String
-        strArquivoFTP = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Arquivo").InnerText)
+        Dim strArquivoRemoto As String
+        strArquivoRemoto = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Arquivo").InnerText)
 
         Return strVersao
 Erro:
@@ -189,10 +189,10 @@ Erro:
         arquivo.Load(strNomeArquivo)
         Dim strVersao As String
         strVersao = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Versao").InnerText)
-        Dim strArquivoFTP As String
-        strArquivoFTP = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Arquivo").InnerText)
+        Dim strArquivoRemoto As String
+        strArquivoRemoto = Trim(arquivo.SelectSingleNode("DalbeRia").SelectSingleNode("Arquivo").InnerText)
 
-        Return strArquivoFTP
+        Return strArquivoRemoto
 Erro:
         MsgBox(Err.Number & Err.Description)
         Return ""
