@@ -177,7 +177,7 @@ Partial Public Class frmMain
 
                     ' The all-ones value is caught before halving and lngChk is then left
                     ' unchanged, so all 32 permission bits of this phone come out set.
-                    If lngChk = 4294967295.0 Then  ' Retirado pois numeros maiores que 2147483648 retornavam negativos.
+                    If lngChk = UInteger.MaxValue Then  ' Retirado pois numeros maiores que 2147483648 retornavam negativos.
                         int = 1
 
                     Else
@@ -546,7 +546,7 @@ err_handler:
         res = MsgBox("Erro " & Err.Number & ", " & Err.Description, , "Erro")
         ' This message box has only an OK button, so the result is never Ignore and the handler
         ' always goes on to close the reader and delete the file.
-        If res = vbIgnore Or res = vbIgnore Then
+        If res = vbIgnore Then
             Resume Next
         End If
 
