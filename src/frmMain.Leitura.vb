@@ -299,8 +299,6 @@ Partial Public Class frmMain
 
         '-----------------------------------------------------------------------------------------------------
 
-        FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
-
         ''' Lê NUM
         FileReader.BaseStream.Seek(0, SeekOrigin.Begin)
         FileReader.DiscardBufferedData()
