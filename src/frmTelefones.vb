@@ -27,17 +27,10 @@ Public Class frmTelefones
 
     Private Sub lvwTelefones_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwTelefones.DoubleClick
         If Me.lvwTelefones.SelectedItems.Count <> 1 Then Exit Sub
-        Dim lvwItem = lvwTelefones.SelectedItems(0)
-        frmEditaTelefone.txtIndice.Text = lvwItem.Text
-        frmEditaTelefone.txtTelefone.Text = lvwItem.SubItems(1).Text
-        ' As with Edita, the number goes into m_strTelefone and the list is filled again.
-        If frmEditaTelefone.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            lvwItem.Text = frmEditaTelefone.txtIndice.Text
-            lvwItem.SubItems(1).Text = frmEditaTelefone.txtTelefone.Text
-            frmMain.m_strTelefone(lvwItem.Text) = lvwItem.SubItems(1).Text
+        ' As with Edita, AbreTelefone writes the number into m_strTelefone and the list is filled
+        ' again.
+        If AbreTelefone(lvwTelefones.SelectedItems(0).Text) Then
             Call fillTelefones()
-
-
         End If
     End Sub
 
